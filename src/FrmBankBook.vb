@@ -38,6 +38,13 @@ Public Class FrmBankBook
     End Function
 
     Private Sub FrmBankBook_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Each filter keeps its "(All)" row, which btnsearch and get_opaning_bal read as 'all'.
+        ClsCommon.bind_list(txtbankname, ClsCommon.dt_account, False)
+        ClsCommon.bind_list(txttranfertype, ClsCommon.dt_tranfer_type_ehi, False)
+        ClsCommon.bind_list(txtcat, ClsCommon.dt_cash_category_ehi, False)
+        ClsCommon.bind_list(txtcashmethord, ClsCommon.dt_cashmethord, False)
+        ClsCommon.bind_list(txtstatus, ClsCommon.dt_val, False)
+        ClsCommon.bind_list(txtreq, ClsCommon.dt_req, False)
     End Sub
 
     ''' <summary>
@@ -383,7 +390,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
                 ( amount ) AS total_in
                 FROM bank_book_ehi WHERE bank_id LIKE ? AND val='1' AND cash_methord='1' AND cdate < ? AND req LIKE ?"
         rs.CursorLocation = CursorLocationEnum.adUseClient
-        rs.Open(sql_command(sql, bank_id, CStr(tdate), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
+        rs.Open(sql_command(sql, bank_id, Format(tdate, "yyyy-MM-dd"), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
         With rs
             If IsDBNull(.Fields("total_in").Value) = False Then
                 inout = .Fields("total_in").Value
@@ -397,7 +404,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
                 ( amount ) AS total_out
                 FROM bank_book_ehi WHERE bank_id LIKE ? AND val='1' AND cash_methord='0' AND cdate < ? AND req LIKE ?"
         rs.CursorLocation = CursorLocationEnum.adUseClient
-        rs.Open(sql_command(sql, bank_id, CStr(tdate), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
+        rs.Open(sql_command(sql, bank_id, Format(tdate, "yyyy-MM-dd"), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
         With rs
             If IsDBNull(.Fields("total_out").Value) = False Then
                 outt = .Fields("total_out").Value

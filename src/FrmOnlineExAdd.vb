@@ -550,8 +550,8 @@ FROM
             rs.Close()
             conn.Close()
             Call Me.Close()
-            ' Reruns the list form's search so the new or changed sale shows there.
-            FrmOnlineEx.btnsearch.PerformClick()
+            ' Reruns FrmFile's list so the new or changed sale shows there.
+            FrmFile.btnupdate.PerformClick()
         Else
             MsgBox("Please check the fieald", vbCritical, "Error")
         End If
