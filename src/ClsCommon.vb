@@ -10,7 +10,8 @@ Public Class ClsCommon
     Public Shared dt_account, dt_tranfer_type_ehi, dt_cash_category_ehi, dt_cashmethord, dt_val, dt_req As DataTable
 
     Public Shared Sub load_data()
-        dt_status_c = load_table("SELECT id, name FROM status_c")
+        ' Newest status first: FrmOnlineExAdd starts a new sale with the first one, and 0 is Cancel.
+        dt_status_c = load_table("SELECT id, name FROM status_c ORDER BY id DESC")
         dt_excursion = load_table("SELECT id, name FROM excursion")
         dt_transfertype = load_table("SELECT id, name FROM transfertype")
         dt_currency = load_table("SELECT inc AS id, alias AS name FROM currency")
