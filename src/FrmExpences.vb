@@ -4,7 +4,7 @@ Imports System.Configuration
 ''' Lists the expense sheets whose date is in the date range. Each row's sub-items are 0 checkbox,
 ''' 1 No, 2 id, 3 to 14 the sheet's fields as the columns name them (7 the amount, 10 the payment
 ''' reference, empty until paid), 15 status, 16 first approval, 17 second approval and 18
-''' completion. FrmUpdateStatus reads them and reruns btnsearch after a change.
+''' completion. FrmUpdateStatus reads them.
 ''' </summary>
 Public Class FrmExpences
     Dim conn As ADODB.Connection
@@ -36,9 +36,9 @@ Public Class FrmExpences
                 For Each field As String In {"id", "sheetno", "edate", "name", "description", "amount", "paydate", "paymethod", "payref", "cuser", "cdt", "euser", "edt"}
                     lv1.Items(i).SubItems.Add(ClsCommon.cell_text(.Fields(field).Value))
                 Next
-                lv1.Items(i).SubItems.Add(If(.Fields("status").Value = 1, "Active", "Cancel"))
+                lv1.Items(i).SubItems.Add(If(ClsCommon.cell_text(.Fields("status").Value) = "1", "Active", "Cancel"))
                 For Each field As String In {"firstap", "secondap", "complet_status"}
-                    lv1.Items(i).SubItems.Add(If(.Fields(field).Value = 1, "Done", "Pending"))
+                    lv1.Items(i).SubItems.Add(If(ClsCommon.cell_text(.Fields(field).Value) = "1", "Done", "Pending"))
                 Next
                 .MoveNext()
             Next
@@ -59,19 +59,23 @@ Public Class FrmExpences
         conn.Close()
     End Sub
 
-    ' FrmUpdateStatus reruns btnsearch itself after a change.
+    ' FrmUpdateStatus reruns btnsearch while it is still open, which Mono does not do for a form
+    ' that a modal dialog has disabled, so each button lists again after it.
     Private Sub btncomplete_Click(sender As Object, e As EventArgs) Handles btncomplete.Click
         FrmUpdateStatus.form_id = 4
         FrmUpdateStatus.ShowDialog()
+        btnsearch.PerformClick()
     End Sub
 
     Private Sub btnfirstap_Click(sender As Object, e As EventArgs) Handles btnfirstap.Click
         FrmUpdateStatus.form_id = 5
         FrmUpdateStatus.ShowDialog()
+        btnsearch.PerformClick()
     End Sub
 
     Private Sub btnsecondap_Click(sender As Object, e As EventArgs) Handles btnsecondap.Click
         FrmUpdateStatus.form_id = 6
         FrmUpdateStatus.ShowDialog()
+        btnsearch.PerformClick()
     End Sub
 End Class

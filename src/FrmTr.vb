@@ -35,12 +35,12 @@ Public Class FrmTr
                 For Each field As String In {"id", "trno", "guide", "excursion", "agent", "pax", "fdate", "tdate", "days", "freedays", "dayrate", "otheramount", "total", "note", "cuser", "cdt", "euser", "edt", "paymethod", "paydate"}
                     lv1.Items(i).SubItems.Add(ClsCommon.cell_text(.Fields(field).Value))
                 Next
-                lv1.Items(i).SubItems.Add(If(.Fields("status").Value = 1, "Active", "Cancel"))
+                lv1.Items(i).SubItems.Add(If(ClsCommon.cell_text(.Fields("status").Value) = "1", "Active", "Cancel"))
                 ' A TR is paid once it has a payment date.
                 lv1.Items(i).SubItems.Add(If(IsDBNull(.Fields("paydate").Value), "Pending", "Done"))
                 lv1.Items(i).SubItems.Add(ClsCommon.cell_text(.Fields("paidamount").Value))
                 lv1.Items(i).SubItems.Add(ClsCommon.cell_text(.Fields("payref").Value))
-                lv1.Items(i).SubItems.Add(If(.Fields("firstap").Value = 1, "Done", ""))
+                lv1.Items(i).SubItems.Add(If(ClsCommon.cell_text(.Fields("firstap").Value) = "1", "Done", ""))
                 .MoveNext()
             Next
         End With

@@ -1,11 +1,11 @@
 #!/usr/bin/env bash
 # Starts the MariaDB stand-in for the SQL Server that Taltalia was written against, on 127.0.0.1
-# port 3317 (App.config's constr and constr1). A new data folder (TALTALIA_DB_DIR, outside the
-# tracked files) gets db/schema.sql and stubs/db/sample.sql. The server is left running; starting
+# port 3317 (App.config's constr and constr1). A new data folder (.db, which git ignores, or
+# TALTALIA_DB_DIR) gets db/schema.sql and stubs/db/sample.sql. The server is left running; starting
 # it twice is harmless.
 set -e
 top=$(cd "$(dirname "$0")/.." && pwd)
-data=${TALTALIA_DB_DIR:-/tmp/taltalia-db}
+data=${TALTALIA_DB_DIR:-$top/.db}
 sock=$data/mysqld.sock
 sql="mariadb --no-defaults -S $sock -uroot"
 if mariadb-admin --no-defaults -S "$sock" -uroot ping >/dev/null 2>&1; then

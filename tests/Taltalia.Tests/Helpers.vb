@@ -62,15 +62,19 @@ Module Helpers
         Forms.FrmMain.Show()
     End Sub
 
+    Private answering As Timer
+
     ''' <summary>
     ''' Answers the modal forms the next action shows, in turn: a text clicks the button with that
     ''' text, an Action(Of Form) is handed the form. The returned list gets each message box's
-    ''' text, or each other dialog's title. It gives up after ten seconds.
+    ''' text, or each other dialog's title. It gives up after ten seconds, or at the next call.
     ''' </summary>
     Function answer(ByVal ParamArray answers() As Object) As List(Of String)
         Dim seen As New List(Of String)
         Dim waiting As New Queue(Of Object)(answers)
+        answering?.Stop()
         Dim timer As New Timer With {.Interval = 50}
+        answering = timer
         Dim deadline As Date = Now.AddSeconds(10)
         AddHandler timer.Tick,
             Sub()
