@@ -8,7 +8,6 @@ Imports MySqlConnector
 Namespace ADODB
 
     Public Enum CursorLocationEnum
-        adUseServer = 2
         adUseClient = 3
     End Enum
 
@@ -17,7 +16,6 @@ Namespace ADODB
     End Enum
 
     Public Enum LockTypeEnum
-        adLockPessimistic = 2
         adLockOptimistic = 3
     End Enum
 

@@ -14,10 +14,7 @@ Namespace Microsoft.Office.Interop.Excel
         Public UserControl As Boolean
         Public ActiveWorkbook As Workbook
 
-        Public Property Visible As Boolean
-            Get
-                Return False
-            End Get
+        Public WriteOnly Property Visible As Boolean
             Set(ByVal value As Boolean)
                 If value Then
                     For Each book As Workbook In Workbooks.list
