@@ -119,6 +119,7 @@ Partial Class FrmAddBankBookEntry
         Me.txtin.Checked = True
         Me.txtin.Location = New System.Drawing.Point(130, 167)
         Me.txtin.Name = "txtin"
+        Me.txtin.Size = New System.Drawing.Size(36, 17)
         Me.txtin.TabIndex = 5
         Me.txtin.TabStop = True
         Me.txtin.Text = "In"
@@ -128,6 +129,7 @@ Partial Class FrmAddBankBookEntry
         Me.txtout.AutoSize = True
         Me.txtout.Location = New System.Drawing.Point(200, 167)
         Me.txtout.Name = "txtout"
+        Me.txtout.Size = New System.Drawing.Size(42, 17)
         Me.txtout.TabIndex = 6
         Me.txtout.Text = "Out"
         '

@@ -165,6 +165,7 @@ Partial Class FrmBankBook
         '
         'tdate1
         '
+        Me.tdate1.CustomFormat = "yyyy-MM-dd"
         Me.tdate1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.tdate1.Location = New System.Drawing.Point(130, 30)
         Me.tdate1.Name = "tdate1"
@@ -173,6 +174,7 @@ Partial Class FrmBankBook
         '
         'fdate1
         '
+        Me.fdate1.CustomFormat = "yyyy-MM-dd"
         Me.fdate1.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.fdate1.Location = New System.Drawing.Point(6, 31)
         Me.fdate1.Name = "fdate1"

@@ -291,6 +291,7 @@ Partial Class FrmOnlineExAdd
         '
         'tdate
         '
+        Me.tdate.CustomFormat = "yyyy-MM-dd"
         Me.tdate.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.tdate.Location = New System.Drawing.Point(717, 92)
         Me.tdate.Name = "tdate"

@@ -28,8 +28,8 @@ Public Class BankBookTests
         Forms.FrmMain.btnbankbook.PerformClick()
         book = Forms.FrmBankBook
         book.txtbankname.SelectedValue = 901
-        book.fdate1.Value = #2/1/2031#
-        book.tdate1.Value = #2/28/2031#
+        type_date(book.fdate1, "2031-02-01")
+        type_date(book.tdate1, "2031-02-28")
     End Sub
 
     Private Function id_of(ByVal bank_ref As String) As String

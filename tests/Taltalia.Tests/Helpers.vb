@@ -120,6 +120,23 @@ Module Helpers
     End Sub
 
     ''' <summary>
+    ''' Types a date such as 2031-02-01 into a picker as a user does: clicks its first part, types
+    ''' the digits, and at each "-" moves to the next part with the Right key.
+    ''' </summary>
+    Sub type_date(ByVal picker As DateTimePicker, ByVal text As String)
+        Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+        picker.Refresh()
+        GetType(Control).GetMethod("OnMouseDown", flags).Invoke(picker, {New MouseEventArgs(MouseButtons.Left, 1, 6, 8, 0)})
+        For Each key As Char In text
+            If key = "-"c Then
+                GetType(Control).GetMethod("OnKeyDown", flags).Invoke(picker, {New KeyEventArgs(Keys.Right)})
+            Else
+                GetType(Control).GetMethod("OnKeyPress", flags).Invoke(picker, {New KeyPressEventArgs(key)})
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
     ''' The list's rows as their cells' text.
     ''' </summary>
     Function rows(ByVal list As ListView) As List(Of String())

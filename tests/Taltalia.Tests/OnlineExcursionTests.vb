@@ -146,7 +146,7 @@ Public Class OnlineExcursionTests
     <Fact>
     Sub Create_adds_the_sale_that_FrmFile_then_lists_and_without_a_WhatsApp_no_writes_nothing()
         Dim sale = open_new_sale()
-        sale.tdate.Value = #5/10/2032#
+        type_date(sale.tdate, "2032-05-10")
         sale.txtcliantref.Text = "T-NEW-C"
         sale.txtlocalref.Text = "T-NEW-L"
         sale.txtagent.SelectedValue = 901
