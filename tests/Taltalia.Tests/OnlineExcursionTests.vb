@@ -8,7 +8,7 @@ Public Class OnlineExcursionTests
     Private file As Taltalia.FrmFile
 
     Public Sub New()
-        exec("DELETE FROM onlineselling WHERE exdate='2032-05-10'")
+        exec("DELETE FROM onlineselling WHERE exdate='2032-05-10' OR cliantrefno='T-NEW-C'")
         exec("DELETE FROM rate WHERE excursion=901")
         exec("DELETE FROM excursion WHERE id=901")
         exec("DELETE FROM hotel WHERE id=901")
