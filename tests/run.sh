@@ -4,6 +4,11 @@
 set -euo pipefail
 top=$(cd "$(dirname "$0")/.." && pwd)
 bash "$top/stubs/db.sh"
+# The tests store the runner's own version in system_version; put the stored one back at the end.
+sql="mariadb --no-defaults -S ${TALTALIA_DB_DIR:-$top/.db}/mysqld.sock -uroot dbo"
+version=$($sql -N -e "SELECT version FROM system_version")
+restore() { $sql -e "UPDATE system_version SET version='$version'"; }
+trap restore EXIT
 dotnet build "$top/tests/Taltalia.Tests/Taltalia.Tests.vbproj" -nologo -v q
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 cd "$top/tests/Taltalia.Tests/bin/Debug/net48"
