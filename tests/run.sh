@@ -4,11 +4,11 @@
 set -euo pipefail
 top=$(cd "$(dirname "$0")/.." && pwd)
 bash "$top/stubs/db.sh"
-# The tests store the runner's own version in system_version; put the stored one back at the end.
-sql="mariadb --no-defaults -S ${TALTALIA_DB_DIR:-$top/.db}/mysqld.sock -uroot dbo"
-version=$($sql -N -e "SELECT version FROM system_version")
-restore() { $sql -e "UPDATE system_version SET version='$version'"; }
-trap restore EXIT
+# The tests add rows of their own and change system_version; put the three databases back at the end.
+sock="-S ${TALTALIA_DB_DIR:-$top/.db}/mysqld.sock -uroot"
+saved=$(mktemp)
+mariadb-dump --no-defaults $sock --databases dbo acc somo > "$saved"
+trap 'mariadb --no-defaults $sock < "$saved"; rm -f "$saved"' EXIT
 dotnet build "$top/tests/Taltalia.Tests/Taltalia.Tests.vbproj" -nologo -v q
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 cd "$top/tests/Taltalia.Tests/bin/Debug/net48"
