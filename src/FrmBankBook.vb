@@ -109,9 +109,10 @@ Public Class FrmBankBook
             search_params = {"%" & txtnote.Text & "%"}
         ElseIf tab_id = 4 Then
             ' A filter of "%" matches any value in a LIKE test, and that is how "(All)" reaches
-            ' this query.
+            ' this query. A NULL note counts as empty and a NULL req as Pending (0), as the list
+            ' shows them.
             search_val = " WHERE bank_book_ehi.cdate >=? AND bank_book_ehi.cdate <=? AND bank_book_ehi.bank_id LIKE ?
-AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? AND val LIKE ? AND bank_book_ehi.note LIKE ? AND bank_book_ehi.cat_id Like ? AND bank_book_ehi.req LIKE ? ORDER BY bank_book_ehi.cdate ASC"
+AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? AND val LIKE ? AND COALESCE(bank_book_ehi.note, '') LIKE ? AND bank_book_ehi.cat_id Like ? AND COALESCE(bank_book_ehi.req, 0) LIKE ? ORDER BY bank_book_ehi.cdate ASC"
             search_params = {fdate, tdate, bank_id, tranfer_id, cash_methord_id, status_id, "%" & note & "%", cat_id, rval}
         End If
 
@@ -135,6 +136,8 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
         With rs
             ' With no matching rows, the list keeps only the opening row, if there is one.
             If .RecordCount = 0 Then
+                rs.Close()
+                conn.Close()
                 Exit Sub
             End If
             .MoveFirst()
@@ -388,7 +391,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
 
         sql = "SELECT SUM
                 ( amount ) AS total_in
-                FROM bank_book_ehi WHERE bank_id LIKE ? AND val='1' AND cash_methord='1' AND cdate < ? AND req LIKE ?"
+                FROM bank_book_ehi WHERE bank_id LIKE ? AND val='1' AND cash_methord='1' AND cdate < ? AND COALESCE(req, 0) LIKE ?"
         rs.CursorLocation = CursorLocationEnum.adUseClient
         rs.Open(sql_command(sql, bank_id, Format(tdate, "yyyy-MM-dd"), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
         With rs
@@ -402,7 +405,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
 
         sql = "SELECT SUM
                 ( amount ) AS total_out
-                FROM bank_book_ehi WHERE bank_id LIKE ? AND val='1' AND cash_methord='0' AND cdate < ? AND req LIKE ?"
+                FROM bank_book_ehi WHERE bank_id LIKE ? AND val='1' AND cash_methord='0' AND cdate < ? AND COALESCE(req, 0) LIKE ?"
         rs.CursorLocation = CursorLocationEnum.adUseClient
         rs.Open(sql_command(sql, bank_id, Format(tdate, "yyyy-MM-dd"), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
         With rs
@@ -413,6 +416,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
 
         End With
         rs.Close()
+        conn.Close()
 
         running_bal = (opaning_bal + inout) - outt
 

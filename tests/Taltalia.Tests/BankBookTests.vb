@@ -36,6 +36,10 @@ Public Class BankBookTests
         Return scalar("SELECT id FROM bank_book_ehi WHERE bank_ref=?", bank_ref).ToString()
     End Function
 
+    Private Function connections() As Object
+        Return scalar("SELECT COUNT(*) FROM information_schema.PROCESSLIST")
+    End Function
+
     Private Sub check(ByVal bank_ref As String)
         book.lv1.Items.Cast(Of ListViewItem).First(Function(item) item.SubItems(7).Text = bank_ref).Checked = True
     End Sub
@@ -49,6 +53,15 @@ Public Class BankBookTests
         Assert.Equal({"T-REF-B", "100.00", "1,400.00", "Cancel"}, {list(2)(7), list(2)(9), list(2)(10), list(2)(12)})
         Assert.Equal({"T-REF-C", "40.00", "1,360.00"}, {list(3)(7), list(3)(9), list(3)(10)})
         Assert.Equal(4, list.Count)
+        ' Entries whose note and req are NULL count in the opening balance and in the list, and a
+        ' search again leaves no connection open.
+        exec("INSERT INTO bank_book_ehi (cdate, cat_id, bank_id, tranfer_type_id, cash_methord, amount, val)
+              VALUES ('2031-01-08', 1, 901, 1, 1, 5, 1), ('2031-02-04', 1, 901, 1, 1, 10, 1)")
+        Dim open = connections()
+        book.btnsearch.PerformClick()
+        Assert.Equal(open, connections())
+        list = rows(book.lv1)
+        Assert.Equal({"1155.00", "10.00", "1,375.00"}, {list(0)(10), list(4)(8), list(4)(10)})
     End Sub
 
     <Fact>
@@ -74,6 +87,11 @@ Public Class BankBookTests
         book.txtrefno.Text = ""
         press_enter(book.txtrefno)
         Assert.Equal({"T-REF-A"}, rows(book.lv1).Select(Function(r) r(7)))
+        Dim open = connections()
+        book.txtrefno.Text = "0"
+        press_enter(book.txtrefno)
+        Assert.Empty(rows(book.lv1))
+        Assert.Equal(open, connections())
     End Sub
 
     <Fact>
