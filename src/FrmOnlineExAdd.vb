@@ -319,6 +319,8 @@ FROM
         With rs1
             If .RecordCount = 0 Then
                 MsgBox("Can not find the reference,Please check again", MsgBoxStyle.Exclamation, "Not Found")
+                rs1.Close()
+                conn1.Close()
                 Exit Sub
             End If
             .MoveFirst()
@@ -340,6 +342,8 @@ FROM
         End With
         With rs1
             If .RecordCount = 0 Then
+                rs1.Close()
+                conn1.Close()
                 Exit Sub
             End If
             .MoveFirst()
@@ -405,6 +409,8 @@ FROM
         End With
         With rs1
             If .RecordCount = 0 Then
+                rs1.Close()
+                conn1.Close()
                 Exit Sub
             End If
             .MoveFirst()
@@ -423,6 +429,8 @@ FROM
         End With
         With rs
             If .RecordCount = 0 Then
+                rs.Close()
+                conn.Close()
                 Exit Sub
             End If
             .MoveFirst()
@@ -438,6 +446,8 @@ FROM
         End With
         With rs
             If .RecordCount = 0 Then
+                rs.Close()
+                conn.Close()
                 Exit Sub
             End If
             .MoveFirst()
