@@ -255,24 +255,24 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
         list(req_no, frmdate, todate, bank_id, type_id, methord_id, status_id, 4, note, cat_id, reconciliation_val)
     End Sub
 
-    Private Sub txtrefno_KyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtrefno.KeyPress
-        ' Chr(13) is the Enter key. An empty box does nothing. list reads the text box itself for
-        ' this tab and passes fdate "%", so no opening row is added.
-        If e.KeyChar = Chr(13) Then
+    Private Sub txtrefno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtrefno.KeyPress
+        ' Enter runs the search; an empty box does nothing. list reads the text box itself for this
+        ' tab and passes fdate "%", so no opening row is added.
+        If e.KeyChar = ControlChars.Cr Then
             If txtrefno.Text <> "" Then
                 list(txtrefno.Text, "%", "%", "%", "%", "%", "%", 1, "%", "%", "%")
             End If
         End If
     End Sub
-    Private Sub txtbanrefno_KyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtbanrefno.KeyPress
-        If e.KeyChar = Chr(13) Then
+    Private Sub txtbanrefno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtbanrefno.KeyPress
+        If e.KeyChar = ControlChars.Cr Then
             If txtbanrefno.Text <> "" Then
                 list(txtbanrefno.Text, "%", "%", "%", "%", "%", "%", 2, "%", "%", "%")
             End If
         End If
     End Sub
-    Private Sub txtnote_KyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtnote.KeyPress
-        If e.KeyChar = Chr(13) Then
+    Private Sub txtnote_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtnote.KeyPress
+        If e.KeyChar = ControlChars.Cr Then
             If txtnote.Text <> "" Then
                 list(txtnote.Text, "%", "%", "%", "%", "%", "%", 3, "%", "%", "%")
             End If
