@@ -362,11 +362,11 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
             search_val = "1"
         End If
         Dim insert_date As Date = "2024-07-01"
-        Dim opaning_bal, running_bal, inout, outt As Decimal
+        Dim opaning_bal, running_bal, total_in, total_out As Decimal
         opaning_bal = 0
         running_bal = 0
-        inout = 0
-        outt = 0
+        total_in = 0
+        total_out = 0
         ' The "all accounts" value adds up the opening balances and movements of every account.
         If bank_id = "999999" Then
             bank_id = "%"
@@ -396,7 +396,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
         rs.Open(sql_command(sql, bank_id, Format(tdate, "yyyy-MM-dd"), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
         With rs
             If IsDBNull(.Fields("total_in").Value) = False Then
-                inout = .Fields("total_in").Value
+                total_in = .Fields("total_in").Value
             End If
 
 
@@ -410,7 +410,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
         rs.Open(sql_command(sql, bank_id, Format(tdate, "yyyy-MM-dd"), search_val), , CursorTypeEnum.adOpenUnspecified, LockTypeEnum.adLockOptimistic)
         With rs
             If IsDBNull(.Fields("total_out").Value) = False Then
-                outt = .Fields("total_out").Value
+                total_out = .Fields("total_out").Value
             End If
 
 
@@ -418,7 +418,7 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
         rs.Close()
         conn.Close()
 
-        running_bal = (opaning_bal + inout) - outt
+        running_bal = (opaning_bal + total_in) - total_out
 
         Return running_bal
     End Function
