@@ -445,9 +445,8 @@ AND bank_book_ehi.tranfer_type_id LIKE ? AND bank_book_ehi.cash_methord LIKE ? A
         Dim cnt As Integer = 0
         If lv1.Items.Count > 0 Then
             Dim answer As String
-            ' AbortRetryIgnore (2) + OkCancel (1) = 3, which is the YesNoCancel style. Yes marks
-            ' entries as done, No sets them back to pending, and Cancel does nothing.
-            answer = MsgBox("Do You Want To Reconciliation Done this?", MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.OkCancel + MsgBoxStyle.Question, "User Repsonse")
+            ' Yes marks entries as done, No sets them back to pending, and Cancel does nothing.
+            answer = MsgBox("Do You Want To Reconciliation Done this?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Question, "User Repsonse")
             If answer = vbYes Then
                 connetdb()
                 cmd.CommandText = "bank_book_ehi"
