@@ -280,7 +280,7 @@ FROM
     ''' <summary>
     ''' The lookup runs only when Enter is pressed in the box.
     ''' </summary>
-    Private Sub txtcliantref_TextChanged(sender As Object, e As KeyEventArgs) Handles txtcliantref.KeyDown
+    Private Sub txtcliantref_KeyDown(sender As Object, e As KeyEventArgs) Handles txtcliantref.KeyDown
 
         If e.KeyCode = Keys.Enter Then
             Call get_data_from_somo("ndog", txtcliantref.Text)
@@ -288,7 +288,7 @@ FROM
 
     End Sub
 
-    Private Sub txtlocalref_TextChanged(sender As Object, e As KeyEventArgs) Handles txtlocalref.KeyDown
+    Private Sub txtlocalref_KeyDown(sender As Object, e As KeyEventArgs) Handles txtlocalref.KeyDown
         If e.KeyCode = Keys.Enter Then
             Call get_data_from_somo("inc", txtlocalref.Text)
         End If
