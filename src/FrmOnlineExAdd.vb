@@ -157,9 +157,9 @@ FROM
         cmd.Parameters.Append(cmd.CreateParameter("ttid", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, If(ttid, "")))
         cmd.Parameters.Append(cmd.CreateParameter("cid", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, If(cid, "")))
         With rs
-            ' A client cursor gives a real RecordCount. Lock type 2 is adLockPessimistic.
+            ' A client cursor gives a real RecordCount.
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(cmd, , ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(cmd, , ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs
             If .RecordCount = 0 Then
@@ -314,7 +314,7 @@ FROM
         cmd1.Parameters.Append(cmd1.CreateParameter("refno", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, refno))
         With rs1
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(cmd1, , ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(cmd1, , ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs1
             If .RecordCount = 0 Then
@@ -338,7 +338,7 @@ FROM
         sql = "SELECT * FROM people WHERE claim LIKE '" & inc & "'"
         With rs1
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs1
             If .RecordCount = 0 Then
@@ -358,7 +358,7 @@ FROM
         sql = "SELECT COUNT(*) AS adult FROM people WHERE claim LIKE '" & inc & "' AND (human='MR' OR human='MRS')"
         With rs1
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs1
             If .RecordCount = 0 Then
@@ -373,7 +373,7 @@ FROM
         sql = "SELECT COUNT(*) AS child FROM people WHERE claim LIKE '" & inc & "' AND human='CHD'"
         With rs1
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs1
             If .RecordCount = 0 Then
@@ -388,7 +388,7 @@ FROM
         sql = "SELECT COUNT(*) AS inf FROM people WHERE claim LIKE '" & inc & "' AND human='INF'"
         With rs1
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs1
             If .RecordCount = 0 Then
@@ -405,7 +405,7 @@ FROM
         sql = "SELECT hotel FROM [order] WHERE claim LIKE '" & inc & "' AND hotel <> '-2147483647' AND hotel IS NOT NULL"
         With rs1
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn1, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs1
             If .RecordCount = 0 Then
@@ -425,7 +425,7 @@ FROM
         sql = "SELECT * FROM agent WHERE samoid LIKE '" & rc & "'"
         With rs
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs
             If .RecordCount = 0 Then
@@ -442,7 +442,7 @@ FROM
         sql = "SELECT * FROM hotel WHERE samohotelid LIKE '" & hotelid & "'"
         With rs
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-            .Open(sql, conn, ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+            .Open(sql, conn, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
         End With
         With rs
             If .RecordCount = 0 Then
@@ -468,7 +468,7 @@ FROM
             cmd.CommandText = "onlineselling"
             With rs
                 .CursorLocation = ADODB.CursorLocationEnum.adUseClient
-                .Open(cmd, , ADODB.CursorTypeEnum.adOpenUnspecified, 2)
+                .Open(cmd, , ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
             End With
             With rs
 

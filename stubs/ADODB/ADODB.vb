@@ -16,6 +16,7 @@ Namespace ADODB
     End Enum
 
     Public Enum LockTypeEnum
+        adLockPessimistic = 2
         adLockOptimistic = 3
     End Enum
 
