@@ -298,18 +298,18 @@ FROM
     ''' maps the partner and hotel ids to local agent and hotel ids. Any step that finds no row ends
     ''' the lookup, so later fields keep their old values.
     ''' </summary>
-    Private Sub get_data_from_somo(qq As String, refno As String)
+    Private Sub get_data_from_somo(ref_column As String, refno As String)
         '=================================get data from somo ==============================================
         'get data from claim
-        Dim rc As Integer
+        Dim partner_id As Integer
         Dim hotelid As Integer
         Dim inc As Integer
         Dim ndog As Integer
 
         Call connetdb1()
-        ' qq goes into the SQL text as a column name, so only the fixed names passed by the two
-        ' KeyDown handlers may be used. refno goes in as a parameter.
-        sql = "SELECT inc,partner,ndog FROM claim WHERE " & qq & " LIKE ?"
+        ' ref_column goes into the SQL text as a column name, so only the fixed names passed by the
+        ' two KeyDown handlers may be used. refno goes in as a parameter.
+        sql = "SELECT inc,partner,ndog FROM claim WHERE " & ref_column & " LIKE ?"
         cmd1.CommandText = sql
         cmd1.Parameters.Append(cmd1.CreateParameter("refno", ADODB.DataTypeEnum.adVarChar, ADODB.ParameterDirectionEnum.adParamInput, 255, refno))
         With rs1
@@ -324,7 +324,7 @@ FROM
                 Exit Sub
             End If
             .MoveFirst()
-            rc = .Fields("partner").Value
+            partner_id = .Fields("partner").Value
             inc = .Fields("inc").Value
             ndog = .Fields("ndog").Value
 
@@ -422,7 +422,7 @@ FROM
         '========================get id from new system ===============
 
         Call connetdb()
-        sql = "SELECT * FROM agent WHERE samoid LIKE '" & rc & "'"
+        sql = "SELECT * FROM agent WHERE samoid LIKE '" & partner_id & "'"
         With rs
             .CursorLocation = ADODB.CursorLocationEnum.adUseClient
             .Open(sql, conn, ADODB.CursorTypeEnum.adOpenUnspecified, ADODB.LockTypeEnum.adLockPessimistic)
