@@ -192,15 +192,14 @@ FROM
 
         Dim oprice As Decimal
         Dim nprice As Decimal
-        Dim price As String = Get_Rate(txthotel.SelectedValue, txtexcursion.SelectedValue, txttranfertype.SelectedValue, txtcurrency.SelectedValue)
-        oprice = CDec(price)
+        oprice = Get_Rate(txthotel.SelectedValue, txtexcursion.SelectedValue, txttranfertype.SelectedValue, txtcurrency.SelectedValue)
         ' Adults pay the full rate, children half, and infants nothing. For example, a rate of
         ' 40.00 with 2 adults and 1 child gives 40.00 * 2 + 20.00 * 1 = 100.00.
         nprice = Format(oprice * adult + (oprice / 2) * child, "0.00")
 
         ' The check is on the total, not the rate, so the message also shows when adult and child
         ' are both zero.
-        If Convert.ToDouble(nprice) = "0.00" Then
+        If nprice = 0 Then
             MsgBox("Rate Not Found", MsgBoxStyle.Critical, "Not Found")
         End If
         txtprice.Text = nprice
