@@ -45,18 +45,18 @@ Public Class FrmUpdateStatus
 
 
         ' Becomes 1 once any checked row passes; otherwise the selection error shows.
-        Dim updated_all As Integer = 0
+        Dim updated_any As Integer = 0
         If form_id = 1 Then
             For index = 0 To FrmTr.lv1.Items.Count - 1
                 ' A row qualifies when column 22 is not Active and column 23 is not Pending.
                 If FrmTr.lv1.Items(index).Checked = True And FrmTr.lv1.Items(index).SubItems(22).Text <> "Active" And FrmTr.lv1.Items(index).SubItems(23).Text <> "Pending" Then
-                    updated_all = 1
+                    updated_any = 1
                     ' Column 2 holds the record id; CInt throws if it is not a number.
                     FrmTr.change_status(CInt(FrmTr.lv1.Items(index).SubItems(2).Text), "status", status_id)
                 End If
             Next
-            If updated_all = 1 Then
-                If updated_all = 1 Then
+            If updated_any = 1 Then
+                If updated_any = 1 Then
                     MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
                     Me.Close()
                 Else
@@ -70,12 +70,12 @@ Public Class FrmUpdateStatus
                 ' Only rows whose column 23 reads Done and column 26 is still empty get the first
                 ' approval.
                 If FrmTr.lv1.Items(index).Checked = True And FrmTr.lv1.Items(index).SubItems(23).Text = "Done" And FrmTr.lv1.Items(index).SubItems(26).Text = "" Then
-                    updated_all = 1
+                    updated_any = 1
                     FrmTr.change_status(CInt(FrmTr.lv1.Items(index).SubItems(2).Text), "firstap", status_id)
                 End If
             Next
-            If updated_all = 1 Then
-                If updated_all = 1 Then
+            If updated_any = 1 Then
+                If updated_any = 1 Then
                     MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
                     Me.Close()
                 Else
@@ -89,12 +89,12 @@ Public Class FrmUpdateStatus
             For index = 0 To FrmExpences.lv1.Items.Count - 1
                 ' Needs a non-empty column 10, column 15 Active and column 16 Done.
                 If FrmExpences.lv1.Items(index).Checked = True And FrmExpences.lv1.Items(index).SubItems(10).Text <> "" And FrmExpences.lv1.Items(index).SubItems(15).Text = "Active" And FrmExpences.lv1.Items(index).SubItems(16).Text = "Done" Then
-                    updated_all = 1
+                    updated_any = 1
                     FrmExpences.change_status(CInt(FrmExpences.lv1.Items(index).SubItems(2).Text), "complet_status", status_id)
                 End If
             Next
-            If updated_all = 1 Then
-                If updated_all = 1 Then
+            If updated_any = 1 Then
+                If updated_any = 1 Then
                     MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
                     ' Reruns the expense search so the list reflects the new values before this
                     ' dialog closes.
@@ -111,12 +111,12 @@ Public Class FrmUpdateStatus
                 ' Needs column 15 Active, column 7 not the text 0.00, column 17 Pending and an
                 ' empty column 10.
                 If FrmExpences.lv1.Items(index).Checked = True And FrmExpences.lv1.Items(index).SubItems(15).Text = "Active" And FrmExpences.lv1.Items(index).SubItems(7).Text <> "0.00" And FrmExpences.lv1.Items(index).SubItems(17).Text = "Pending" And FrmExpences.lv1.Items(index).SubItems(10).Text = "" Then
-                    updated_all = 1
+                    updated_any = 1
                     FrmExpences.change_status(CInt(FrmExpences.lv1.Items(index).SubItems(2).Text), "firstap", status_id)
                 End If
             Next
-            If updated_all = 1 Then
-                If updated_all = 1 Then
+            If updated_any = 1 Then
+                If updated_any = 1 Then
                     MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
                     FrmExpences.btnsearch.PerformClick()
                     Me.Close()
@@ -131,12 +131,12 @@ Public Class FrmUpdateStatus
                 ' Second approval needs an empty column 10, column 16 Done, column 18 Pending and
                 ' column 15 Active.
                 If FrmExpences.lv1.Items(index).Checked = True And FrmExpences.lv1.Items(index).SubItems(10).Text = "" And FrmExpences.lv1.Items(index).SubItems(16).Text = "Done" And FrmExpences.lv1.Items(index).SubItems(18).Text = "Pending" And FrmExpences.lv1.Items(index).SubItems(15).Text = "Active" Then
-                    updated_all = 1
+                    updated_any = 1
                     FrmExpences.change_status(CInt(FrmExpences.lv1.Items(index).SubItems(2).Text), "secondap", status_id)
                 End If
             Next
-            If updated_all = 1 Then
-                If updated_all = 1 Then
+            If updated_any = 1 Then
+                If updated_any = 1 Then
                     MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
                     FrmExpences.btnsearch.PerformClick()
                     Me.Close()
@@ -147,7 +147,7 @@ Public Class FrmUpdateStatus
                 MsgBox("Please Select the Expence Sheet from list", MsgBoxStyle.Critical, "Error")
             End If
         ElseIf form_id = 7 Then
-            If updated_all = 1 Then
+            If updated_any = 1 Then
                 MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
 
                 Me.Close()
@@ -155,7 +155,7 @@ Public Class FrmUpdateStatus
                 MsgBox("Please Check Row status", MsgBoxStyle.Critical, "Error")
             End If
         ElseIf form_id = 8 Then
-            If updated_all = 1 Then
+            If updated_any = 1 Then
                 MsgBox("Successfully Updated list item", MsgBoxStyle.Information, "Successful")
 
                 Me.Close()
