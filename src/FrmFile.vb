@@ -82,10 +82,6 @@ Partial Public Class FrmFile
     Private conn As ADODB.Connection
     Private rs As ADODB.Recordset
     Private cmd As ADODB.Command
-    ''' <summary>
-    ''' In VB.NET one As clause covers every name in the list, so both cs and sql are String. Dim at
-    ''' class level declares private fields, and both start as Nothing.
-    ''' </summary>
     Dim cs, sql As String
     ''' <summary>
     ''' ids starts at 0 until code assigns it, so a check against 0 cannot tell an unset value from
